@@ -29,7 +29,6 @@ Public Class MainWindow
             .Interval = 1000
             .Start()
         End With
-        Me.ShowInTaskbar = False
         Me.TopMost = True
         Me.Visible = True '表示する
     End Sub

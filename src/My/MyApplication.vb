@@ -7,7 +7,7 @@ Partial Friend Class MyApplication
     Public DEFAULT_FILE As String
 
     Public Sub LoadConfig()
-        DEFAULT_FILE = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & "\sample.png"
+        DEFAULT_FILE = IO.Path.Combine(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location), "sample.png")
         ' A blank or whitespace-only setting falls back to sample.png beside the program. Whether
         ' that file exists is not checked.
         If String.IsNullOrWhiteSpace(My.Settings.BackgroundPicture) Then
