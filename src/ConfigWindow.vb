@@ -63,8 +63,8 @@ Public Class ConfigWindow
             label.Parent = previewPicture
             label.BackColor = Color.Transparent
             label.FlatStyle = FlatStyle.Flat
-            ' The labels stay hidden and only hold text, font, colour, position and size;
-            ' previewPicture_Paint draws the visible text.
+            ' The labels start hidden; StyleControl_StyleChange shows those of shown elements, so
+            ' that they can be dragged. previewPicture_Paint draws the text.
             label.Visible = False
         Next
     End Sub
@@ -83,9 +83,6 @@ Public Class ConfigWindow
             styleControl = TabControls.Controls("TabPage" & value).Controls("StyleControl" & value)
             'プレビュー表示
             label.Text = (styleControl.Value)
-            ' This re-hides a label that StyleControl_StyleChange has just made visible. Drawing
-            ' depends on IsShow in the Paint handler, not on label.Visible.
-            label.Visible = False
         Next
         ' Refresh forces previewPicture_Paint to redraw the new text.
         previewPicture.Refresh()
@@ -119,6 +116,11 @@ Public Class ConfigWindow
         For Each value As String In My.Application.ControlList
             ' This runs once per Load; running it again would add a second handler per control.
             AddHandler DirectCast(TabControls.Controls("TabPage" & value).Controls("StyleControl" & value), StyleControl).StyleChange, AddressOf StyleControl_StyleChange
+            'プレビュー用ラベルのドラッグ
+            Dim label As Control = previewPicture.Controls("Preview" & value)
+            AddHandler label.MouseDown, AddressOf PreviewLabel_MouseDown
+            AddHandler label.MouseMove, AddressOf PreviewLabel_MouseMove
+            AddHandler label.MouseUp, AddressOf PreviewLabel_MouseUp
         Next
     End Sub
 
@@ -432,7 +434,7 @@ Public Class ConfigWindow
 
             label = previewPicture.Controls("Preview" & value)
 
-            ' IsShow decides whether text is drawn; label.Visible is always False here.
+            ' IsShow decides whether text is drawn.
             If DirectCast(TabControls.Controls("TabPage" & value).Controls("StyleControl" & value), StyleControl).IsShow = True Then
 
                 '描画する文字

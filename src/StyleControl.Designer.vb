@@ -90,7 +90,6 @@ Partial Class StyleControl
         CustomPointX.Name = "CustomPointX"
         CustomPointX.Size = New Size(74, 23)
         CustomPointX.TabIndex = 5
-        CustomPointX.TextAlign = HorizontalAlignment.Right
         ' 
         ' Label4
         ' 
@@ -112,7 +111,6 @@ Partial Class StyleControl
         CustomPointY.Name = "CustomPointY"
         CustomPointY.Size = New Size(74, 23)
         CustomPointY.TabIndex = 0
-        CustomPointY.TextAlign = HorizontalAlignment.Right
         ' 
         ' customColor
         ' 

@@ -134,7 +134,7 @@ Public Class StyleControl
         RaiseEvent StyleChange(Me)
     End Sub
 
-    Private Sub YearPoint_ValueChanged(sender As Object, e As EventArgs) Handles CustomPointY.ValueChanged, CustomPointX.ValueChanged
+    Private Sub YearPoint_ValueChanged(sender As Object, e As EventArgs) Handles CustomPointY.ValueChanged, CustomPointX.ValueChanged, SeparateText.TextChanged
         RaiseEvent StyleChange(Me)
     End Sub
 

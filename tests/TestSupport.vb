@@ -64,4 +64,80 @@ Friend Module TestSupport
         Return False
     End Function
 
+    ''' <summary>
+    ''' Runs trigger, which shows a modal dialog, and answers it: each step waits until the topmost
+    ''' open form has its title, then acts on it. A step that clicks something that shows another
+    ''' dialog lets the next step answer that one.
+    ''' </summary>
+    Sub Answer(trigger As Action, ParamArray steps() As (Title As String, Act As Action(Of Form)))
+        Dim done = 0
+        Dim waiter As New Timer With {.Interval = 100}
+        AddHandler waiter.Tick, Sub()
+                                    Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault()
+                                    If done = steps.Length OrElse top Is Nothing OrElse top.Text <> steps(done).Title Then Return
+                                    done += 1
+                                    steps(done - 1).Act(top)
+                                End Sub
+        waiter.Start()
+        Try
+            trigger()
+        Finally
+            waiter.Dispose()
+        End Try
+        Assert.Equal(steps.Length, done)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the control from the message loop, so that a dialog it shows does not run inside the
+    ''' step that clicked.
+    ''' </summary>
+    Sub Click(target As Control)
+        target.BeginInvoke(New Action(Sub() Raise(target, "Click", EventArgs.Empty)))
+    End Sub
+
+    Function AllControls(root As Control) As IEnumerable(Of Control)
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' The control of type T nearest to the label with this text, such as the box a label names.
+    ''' </summary>
+    Function Beside(Of T As Control)(dialog As Form, labelText As String) As T
+        Dim label = AllControls(dialog).First(Function(c) TypeOf c Is Label AndAlso c.Text = labelText)
+        Return AllControls(dialog).OfType(Of T)().OrderBy(Function(c) Math.Abs(c.Left - label.Left) + Math.Abs(c.Top - label.Top)).First()
+    End Function
+
+    Sub ClickButton(dialog As Form, text As String)
+        Click(AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text = text))
+    End Sub
+
+    ''' <summary>
+    ''' Answers Mono's colour dialog: clicks the base colour and OK.
+    ''' </summary>
+    Sub PickColor(dialog As Form, wanted As Color)
+        Dim swatch = AllControls(dialog).First(Function(c) c.GetType().Name = "SmallColorControl" AndAlso
+            CType(c.GetType().GetProperty("InternalColor").GetValue(c), Color).ToArgb() = wanted.ToArgb())
+        Raise(swatch, "Click", EventArgs.Empty)
+        ClickButton(dialog, "OK")
+    End Sub
+
+    ''' <summary>
+    ''' Answers Mono's font dialog: picks the font, style and size in its lists and clicks OK.
+    ''' </summary>
+    Sub PickFont(dialog As Form, name As String, style As String, size As String)
+        For Each choice In {("Font:", name), ("Font Style:", style), ("Size:", size)}
+            Dim list = Beside(Of ListBox)(dialog, choice.Item1)
+            list.SelectedIndex = list.FindStringExact(choice.Item2)
+        Next
+        ClickButton(dialog, "OK")
+    End Sub
+
+    ''' <summary>
+    ''' Answers a file dialog: types the path into the file name box and accepts it.
+    ''' </summary>
+    Sub PickFile(dialog As Form, path As String)
+        Beside(Of ComboBox)(dialog, "File name:").Text = path
+        Click(CType(dialog.AcceptButton, Button))
+    End Sub
+
 End Module
