@@ -91,8 +91,8 @@ Friend Module TestSupport
     ''' Clicks the control from the message loop, so that a dialog it shows does not run inside the
     ''' step that clicked.
     ''' </summary>
-    Sub Click(target As Control)
-        target.BeginInvoke(New Action(Sub() Raise(target, "Click", EventArgs.Empty)))
+    Sub Click(target As Control, Optional eventName As String = "Click", Optional args As EventArgs = Nothing)
+        target.BeginInvoke(New Action(Sub() Raise(target, eventName, If(args, EventArgs.Empty))))
     End Sub
 
     Function AllControls(root As Control) As IEnumerable(Of Control)
