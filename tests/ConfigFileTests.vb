@@ -1,7 +1,5 @@
 Public Class ConfigFileTests
 
-    Const Title = "VisualClock設定"
-
     Private Shared Sub ClickLink(link As LinkLabel)
         Click(link, "LinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
@@ -44,10 +42,7 @@ Public Class ConfigFileTests
     <Fact>
     Public Sub ImportFillsTheTabsAndOkSavesThemForTheClock()
         ResetSettings()
-        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), "VisualClockImported.png")
-        Using image As New Bitmap(300, 200)
-            image.Save(picture)
-        End Using
+        Dim picture = NewPicture("VisualClockImported.png")
         Dim imported As New XmlConfigClass With {.StyleImage = picture, .StyleTransparent = "#0000FF"}
         For Each name In App.ControlList
             Dim style As New XmlStyleClass With {
@@ -64,7 +59,7 @@ Public Class ConfigFileTests
         Using clock As New MainWindow()
             clock.Show()
             Pump(200)
-            Answer(Sub() Raise(clock.ImageBox, "MouseUp", Mouse(MouseButtons.Right, 10, 10)),
+            Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
                                seen = CType(window, ConfigWindow)
                                ClickLink(seen.ConfigImport)

@@ -1,12 +1,5 @@
 Public Class ConfigWindowTests
 
-    Const Title = "VisualClock設定"
-
-    Private Shared Function Dialog() As (Window As ConfigWindow, Show As Action)
-        Dim window As New ConfigWindow()
-        Return (window, Sub() window.ShowDialog())
-    End Function
-
     <Fact>
     Public Sub RightClickOpensTheDialogWithTheCurrentSettings()
         ResetSettings()
@@ -21,7 +14,7 @@ Public Class ConfigWindowTests
         Using clock As New MainWindow()
             clock.Show()
             Pump(200)
-            Answer(Sub() Raise(clock.ImageBox, "MouseUp", Mouse(MouseButtons.Right, 10, 10)),
+            Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
                                seen = CType(window, ConfigWindow)
                                picture = Render(seen.previewPicture)
@@ -44,9 +37,8 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub EditingAnElementUpdatesThePreview()
         ResetSettings()
-        Dim config = Dialog()
-        Dim window = config.Window
-        Answer(config.Show,
+        Dim window As New ConfigWindow()
+        Answer(Sub() window.ShowDialog(),
                (Title, Sub() Click(window.StyleControlYear.customFontSelect)),
                ("Font", Sub(fonts) PickFont(fonts, "DejaVu Serif", "Bold", "20")),
                (Title, Sub() Click(window.StyleControlYear.customColorSelect)),
@@ -75,10 +67,9 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub DraggingAPreviewLabelMovesTheElement()
         ResetSettings()
-        Dim config = Dialog()
-        Dim window = config.Window
+        Dim window As New ConfigWindow()
         Dim dragging As Point
-        Answer(config.Show,
+        Answer(Sub() window.ShowDialog(),
                (Title, Sub()
                            Dim year = window.PreviewYear
                            Assert.True(year.Visible)
@@ -98,14 +89,10 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub ChoosingAPictureResizesThePreviewAndTheDialog()
         ResetSettings()
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "VisualClockPicture.png")
-        Using picture As New Bitmap(300, 200)
-            picture.Save(file)
-        End Using
-        Dim config = Dialog()
-        Dim window = config.Window
+        Dim file = NewPicture("VisualClockPicture.png")
+        Dim window As New ConfigWindow()
         Dim before As Size
-        Answer(config.Show,
+        Answer(Sub() window.ShowDialog(),
                (Title, Sub()
                            before = window.Size
                            Click(window.SelectPicButton)
@@ -121,9 +108,8 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub ChoosingTheTransparencyColour()
         ResetSettings()
-        Dim config = Dialog()
-        Dim window = config.Window
-        Answer(config.Show,
+        Dim window As New ConfigWindow()
+        Answer(Sub() window.ShowDialog(),
                (Title, Sub() Click(window.SelectTranslatorinigColorButton)),
                ("Color", Sub(colors) PickColor(colors, Color.FromArgb(0, 0, 255))),
                (Title, Sub() Click(window.NgButton)))
@@ -136,24 +122,25 @@ Public Class ConfigWindowTests
         Using clock As New MainWindow()
             clock.Show()
             Pump(200)
-            Dim rightClick = Sub() Raise(clock.ImageBox, "MouseUp", Mouse(MouseButtons.Right, 10, 10))
-            Answer(rightClick, (Title, Sub(dialog)
-                                           Dim window = CType(dialog, ConfigWindow)
-                                           window.StyleControlYear.setLocation(100, 110)
-                                           window.StyleControlSecond.IsShowCheck.Checked = False
-                                           window.StyleControlSeparate1.SeparateText.Text = "/"
-                                           window.TranslatorinigColor.BackColor = Color.FromArgb(0, 0, 255)
-                                           Click(window.OkButton)
-                                       End Sub))
+            Answer(Sub() RightClick(clock),
+                   (Title, Sub(dialog)
+                               Dim window = CType(dialog, ConfigWindow)
+                               window.StyleControlYear.setLocation(100, 110)
+                               window.StyleControlSecond.IsShowCheck.Checked = False
+                               window.StyleControlSeparate1.SeparateText.Text = "/"
+                               window.TranslatorinigColor.BackColor = Color.FromArgb(0, 0, 255)
+                               Click(window.OkButton)
+                           End Sub))
             Assert.Equal(New Point(100, 110), clock.CurrentTimeYear.Location)
             Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), clock.TransparencyKey.ToArgb())
             Assert.True(clock.Visible)
 
-            Answer(rightClick, (Title, Sub(dialog)
-                                           Dim window = CType(dialog, ConfigWindow)
-                                           window.StyleControlYear.setLocation(200, 210)
-                                           Click(window.NgButton)
-                                       End Sub))
+            Answer(Sub() RightClick(clock),
+                   (Title, Sub(dialog)
+                               Dim window = CType(dialog, ConfigWindow)
+                               window.StyleControlYear.setLocation(200, 210)
+                               Click(window.NgButton)
+                           End Sub))
             Assert.Equal(New Point(100, 110), clock.CurrentTimeYear.Location)
         End Using
         Settings.Reload()
@@ -172,10 +159,9 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub VersionLinkShowsTheProgramsOwnInformation()
         ResetSettings()
-        Dim config = Dialog()
-        Dim window = config.Window
+        Dim window As New ConfigWindow()
         Dim version As VersionWindow = Nothing
-        Answer(config.Show,
+        Answer(Sub() window.ShowDialog(),
                (Title, Sub() Click(window.VersionLabel)),
                ("Visual Clock バージョン情報", Sub(shown)
                                              version = CType(shown, VersionWindow)

@@ -140,4 +140,24 @@ Friend Module TestSupport
         Click(CType(dialog.AcceptButton, Button))
     End Sub
 
+    Friend Const Title = "VisualClock設定"
+
+    ''' <summary>
+    ''' Opens the settings dialog from the clock, as a right-click does.
+    ''' </summary>
+    Sub RightClick(clock As MainWindow)
+        Raise(clock.ImageBox, "MouseUp", Mouse(MouseButtons.Right, 10, 10))
+    End Sub
+
+    ''' <summary>
+    ''' A 300x200 picture in the temporary folder, in a format that Mono draws.
+    ''' </summary>
+    Function NewPicture(fileName As String) As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), fileName)
+        Using picture As New Bitmap(300, 200)
+            picture.Save(file)
+        End Using
+        Return file
+    End Function
+
 End Module
