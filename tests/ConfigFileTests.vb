@@ -1,4 +1,9 @@
 Public Class ConfigFileTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DisposeAnswered()
+    End Sub
 
     Private Shared Sub ClickLink(link As LinkLabel)
         Click(link, "LinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))

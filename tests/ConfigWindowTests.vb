@@ -1,4 +1,9 @@
 Public Class ConfigWindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DisposeAnswered()
+    End Sub
 
     <Fact>
     Public Sub RightClickOpensTheDialogWithTheCurrentSettings()

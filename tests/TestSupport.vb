@@ -3,6 +3,13 @@
 ''' </summary>
 Friend Module TestSupport
 
+    ''' <summary>
+    ''' The settings dialog's title.
+    ''' </summary>
+    Friend Const Title = "VisualClock設定"
+
+    Private ReadOnly Answered As New List(Of Form)
+
     Function Settings() As VisualClock.My.MySettings
         Return VisualClock.My.MySettings.Default
     End Function
@@ -67,16 +74,40 @@ Friend Module TestSupport
     ''' <summary>
     ''' Runs trigger, which shows a modal dialog, and answers it: each step waits until the topmost
     ''' open form has its title, then acts on it. A step that clicks something that shows another
-    ''' dialog lets the next step answer that one.
+    ''' dialog lets the next step answer that one. What a step throws fails the test once the
+    ''' dialogs are closed, as does a dialog that does not come up within 30 seconds.
     ''' </summary>
     Sub Answer(trigger As Action, ParamArray steps() As (Title As String, Act As Action(Of Form)))
         Dim done = 0
+        Dim failure As Exception = Nothing
+        Dim giveUp = Date.Now.AddSeconds(30)
+        ' A step for a dialog that was answered before waits until the dialogs answered since then
+        ' have left their modal loops, so that it runs once the code that showed them has gone on.
+        Dim inItsOwnLoop = Function(top As Form)
+                               Dim last = Answered.LastIndexOf(top)
+                               Return last < 0 OrElse Answered.Skip(last + 1).All(Function(shown) Not shown.Modal)
+                           End Function
         Dim waiter As New Timer With {.Interval = 100}
         AddHandler waiter.Tick, Sub()
-                                    Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault()
-                                    If done = steps.Length OrElse top Is Nothing OrElse top.Text <> steps(done).Title Then Return
+                                    Dim open = Application.OpenForms.Cast(Of Form)().ToList()
+                                    If failure Is Nothing AndAlso done < steps.Length AndAlso Date.Now > giveUp Then
+                                        failure = New TimeoutException("No dialog titled " & steps(done).Title & " came up.")
+                                    End If
+                                    If failure IsNot Nothing Then
+                                        For Each form In Enumerable.Reverse(open)
+                                            If form.Modal Then form.Close()
+                                        Next
+                                        Return
+                                    End If
+                                    Dim top = open.LastOrDefault()
+                                    If done = steps.Length OrElse top Is Nothing OrElse top.Text <> steps(done).Title OrElse Not inItsOwnLoop(top) Then Return
                                     done += 1
-                                    steps(done - 1).Act(top)
+                                    Answered.Add(top)
+                                    Try
+                                        steps(done - 1).Act(top)
+                                    Catch ex As Exception
+                                        failure = ex
+                                    End Try
                                 End Sub
         waiter.Start()
         Try
@@ -84,7 +115,19 @@ Friend Module TestSupport
         Finally
             waiter.Dispose()
         End Try
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.Equal(steps.Length, done)
+    End Sub
+
+    ''' <summary>
+    ''' Disposes the dialogs that Answer answered: under Mono a form left to its finalizer can throw
+    ''' while the test domain unloads.
+    ''' </summary>
+    Sub DisposeAnswered()
+        For Each dialog In Enumerable.Reverse(Answered)
+            dialog.Dispose()
+        Next
+        Answered.Clear()
     End Sub
 
     ''' <summary>
@@ -136,11 +179,12 @@ Friend Module TestSupport
     ''' Answers a file dialog: types the path into the file name box and accepts it.
     ''' </summary>
     Sub PickFile(dialog As Form, path As String)
+        ' Mono's file dialog makes thumbnails of the folder's pictures on a thread of its own, and
+        ' accepting while it is at work can deadlock the dialog.
+        Pump(1000)
         Beside(Of ComboBox)(dialog, "File name:").Text = path
         Click(CType(dialog.AcceptButton, Button))
     End Sub
-
-    Friend Const Title = "VisualClock設定"
 
     ''' <summary>
     ''' Opens the settings dialog from the clock, as a right-click does.
