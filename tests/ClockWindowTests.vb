@@ -7,9 +7,7 @@ Public Class ClockWindowTests
         Settings.SecondColor = "Red"
         Settings.SecondIsShow = False
         App.LoadConfig()
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(300)
+        Using clock = ShowClock()
             Assert.Equal(FormBorderStyle.None, clock.FormBorderStyle)
             Assert.True(clock.TopMost)
             Assert.Equal(New Size(480, 480), clock.Size)
@@ -46,9 +44,7 @@ Public Class ClockWindowTests
     Public Sub LeftDragMovesTheWindowAndTheNextStartOpensThere()
         ResetSettings()
         Dim moved As Point
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             moved = clock.Location + New Size(30, 20)
             Raise(clock.ImageBox, "MouseDown", Mouse(MouseButtons.Left, 10, 5))
             Raise(clock.ImageBox, "MouseMove", Mouse(MouseButtons.Left, 40, 25))
@@ -60,9 +56,7 @@ Public Class ClockWindowTests
         Settings.Reload()
         App.LoadConfig()
         Assert.Equal("年", App.StyleConfig("StyleSeparate1").SeparateText)
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             Assert.Equal(moved, clock.Location)
         End Using
     End Sub

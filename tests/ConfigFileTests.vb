@@ -61,9 +61,7 @@ Public Class ConfigFileTests
             Call New Xml.Serialization.XmlSerializer(GetType(XmlConfigClass)).Serialize(writer, imported)
         End Using
         Dim seen As ConfigWindow = Nothing
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
                                seen = CType(window, ConfigWindow)

@@ -16,9 +16,7 @@ Public Class ConfigWindowTests
         App.LoadConfig()
         Dim seen As ConfigWindow = Nothing
         Dim picture As Bitmap = Nothing
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
                                seen = CType(window, ConfigWindow)
@@ -124,9 +122,7 @@ Public Class ConfigWindowTests
     <Fact>
     Public Sub OkSavesAndAppliesTheSettingsAndCancelDropsThem()
         ResetSettings()
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             Answer(Sub() RightClick(clock),
                    (Title, Sub(dialog)
                                Dim window = CType(dialog, ConfigWindow)
@@ -150,9 +146,7 @@ Public Class ConfigWindowTests
         End Using
         Settings.Reload()
         App.LoadConfig()
-        Using clock As New MainWindow()
-            clock.Show()
-            Pump(200)
+        Using clock = ShowClock()
             Dim picture = Render(clock.ImageBox)
             Assert.Equal(New Point(100, 110), clock.CurrentTimeYear.Location)
             Assert.Equal("/", clock.CurrentTimeSeparate1.Text)

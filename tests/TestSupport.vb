@@ -187,6 +187,16 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' The clock window as a start shows it, from My.Application.StyleConfig.
+    ''' </summary>
+    Function ShowClock() As MainWindow
+        Dim clock As New MainWindow()
+        clock.Show()
+        Pump(200)
+        Return clock
+    End Function
+
+    ''' <summary>
     ''' Opens the settings dialog from the clock, as a right-click does.
     ''' </summary>
     Sub RightClick(clock As MainWindow)
