@@ -581,9 +581,10 @@ Public Class ConfigWindow
             'XMLをコントロールの値に反映
             '背景画像の上書き
             previewPicture.ImageLocation = xmlClass.StyleImage
-            ' Import changes only the dialog's controls. The file's StyleTransparent is not
-            ' applied, and nothing is persisted until OK.
+            ' Import changes only the dialog's controls, the file's StyleTransparent included;
+            ' nothing is persisted until OK.
             ImageFileName.Text = xmlClass.StyleImage
+            TranslatorinigColor.BackColor = convertHTMLtoRGB(xmlClass.StyleTransparent)
 
 
             LoadSetXmlStyle(xmlClass.StyleYear, "Year")
