@@ -75,7 +75,7 @@ Public Class ConfigFileTests
                                Assert.Equal("DejaVu Serif", seen.PreviewYear.Font.Name)
                                Assert.Equal("-", seen.PreviewSeparate1.Text)
                                Assert.False(seen.PreviewMonth.Visible)
-                               Assert.Equal(Color.Blue.ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
+                               Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
                                Click(seen.OkButton)
                            End Sub))
             Assert.Equal(New Size(300, 200), clock.Size)
@@ -84,7 +84,7 @@ Public Class ConfigFileTests
             Assert.True(HasColor(drawn, clock.CurrentTimeYear.Bounds, Color.FromArgb(255, 0, 0)))
         End Using
         Assert.Equal(picture, Settings.BackgroundPicture)
-        Assert.Equal(Color.Blue.ToArgb(), convertHTMLtoRGB(Settings.TranslatorColor).ToArgb())
+        Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), convertHTMLtoRGB(Settings.TranslatorColor).ToArgb())
         Assert.Equal("HH", Settings.HourFormat)
         Assert.Equal("DejaVu Serif", Settings.SecondFontName)
         Assert.Equal("Bold", Settings.SecondFontStyle)
