@@ -384,6 +384,7 @@ Public Class ConfigWindow
 
         'pictureBoxの大きさ
         previewPicture.Size = New Size(pic.Width + 2, pic.Height + 2)
+        pic.Dispose()
 
         'ラベル表示位置
         ' バージョンラベルの位置設定
@@ -574,10 +575,16 @@ Public Class ConfigWindow
             Dim sr As StreamReader = New StreamReader(FileName, New System.Text.UTF8Encoding(False))
 
             ' デシリアライズし、XMLファイルを取得する
-            xmlClass = CType(serializer.Deserialize(sr), XmlConfigClass)
-
-            'ファイルストリームを閉じる
-            sr.Close()
+            ' A file that is not a settings file leaves the dialog as it was.
+            Try
+                xmlClass = CType(serializer.Deserialize(sr), XmlConfigClass)
+            Catch ex As InvalidOperationException
+                MessageBox.Show("設定ファイルを読み込めませんでした")
+                Return
+            Finally
+                'ファイルストリームを閉じる
+                sr.Close()
+            End Try
             'XMLをコントロールの値に反映
             '背景画像の上書き
             previewPicture.ImageLocation = xmlClass.StyleImage

@@ -60,11 +60,20 @@ Public Class ConfigFileTests
         Using writer As New IO.StreamWriter(file)
             Call New Xml.Serialization.XmlSerializer(GetType(XmlConfigClass)).Serialize(writer, imported)
         End Using
+        Dim broken = IO.Path.Combine(IO.Path.GetTempPath(), "VisualClockBroken.vcc")
+        IO.File.WriteAllText(broken, "<XmlConfigClass><StyleImage>")
         Dim seen As ConfigWindow = Nothing
         Using clock = ShowClock()
             Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
                                seen = CType(window, ConfigWindow)
+                               ClickLink(seen.ConfigImport)
+                           End Sub),
+                   ("読み込む設定ファイルを選択してください", Sub(files) PickFile(files, broken)),
+                   ("", Sub(message) ClickButton(message, "OK")),
+                   (Title, Sub()
+                               Assert.Equal(App.DEFAULT_FILE, seen.ImageFileName.Text)
+                               IO.File.Open(broken, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
                                ClickLink(seen.ConfigImport)
                            End Sub),
                    ("読み込む設定ファイルを選択してください", Sub(files) PickFile(files, file)),
