@@ -97,6 +97,7 @@ Public Class MainWindow
                 My.Application.LoadConfig()
                 setConfigStyle()
             End If
+            ConfigWindow.Dispose()
             Me.Visible = True
         End If
     End Sub
@@ -140,6 +141,7 @@ Public Class MainWindow
         ' The form takes the image's size, so the image placed at (0,0) covers the whole window.
         ImageBox.Size = ImageObject.Size
         Me.Size = ImageObject.Size
+        ImageObject.Dispose()
     End Sub
 
     Private Sub setConfigStyleItem(target As Label, value As StyleClass)
@@ -178,9 +180,9 @@ Public Class MainWindow
                 e.Graphics.DrawString(Value, TimeControl.Font, Drawing, drawingRectangle, stringFormat)
                 '後かたづけ
                 Drawing.Dispose()
-                stringFormat.Dispose()
             End If
         Next
+        stringFormat.Dispose()
     End Sub
 
 #End Region

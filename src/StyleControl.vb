@@ -139,24 +139,25 @@ Public Class StyleControl
     End Sub
 
     Private Sub customFontSelect_Click(sender As Object, e As EventArgs) Handles customFontSelect.Click
-        Dim fontDialog = New FontDialog()
-        fontDialog.Font = StyleFont
-        fontDialog.MaxSize = 256
-        fontDialog.MinSize = 6
-        fontDialog.FontMustExist = True
-        fontDialog.AllowVerticalFonts = False
-        fontDialog.ShowColor = False
-        fontDialog.ShowEffects = False
-        fontDialog.FixedPitchOnly = False
-        fontDialog.AllowVectorFonts = True
-        Dim cancel = fontDialog.ShowDialog()
-        ' A cancelled dialog leaves the style unchanged and raises no event.
-        If cancel = DialogResult.Cancel Then
-            Return
-        End If
-        customFontName.Text = fontDialog.Font.Name
-        customFontSize.Text = fontDialog.Font.Size.ToString()
-        customFontStyle.Text = fontDialog.Font.Style.ToString()
+        Using fontDialog = New FontDialog(), shownFont = StyleFont
+            fontDialog.Font = shownFont
+            fontDialog.MaxSize = 256
+            fontDialog.MinSize = 6
+            fontDialog.FontMustExist = True
+            fontDialog.AllowVerticalFonts = False
+            fontDialog.ShowColor = False
+            fontDialog.ShowEffects = False
+            fontDialog.FixedPitchOnly = False
+            fontDialog.AllowVectorFonts = True
+            Dim cancel = fontDialog.ShowDialog()
+            ' A cancelled dialog leaves the style unchanged and raises no event.
+            If cancel = DialogResult.Cancel Then
+                Return
+            End If
+            customFontName.Text = fontDialog.Font.Name
+            customFontSize.Text = fontDialog.Font.Size.ToString()
+            customFontStyle.Text = fontDialog.Font.Style.ToString()
+        End Using
         RaiseEvent StyleChange(Me)
     End Sub
 
@@ -170,6 +171,7 @@ Public Class StyleControl
         If ret = DialogResult.OK Then
             customColor.BackColor = colorDialog.Color
         End If
+        colorDialog.Dispose()
         RaiseEvent StyleChange(Me)
     End Sub
 
@@ -361,6 +363,7 @@ Public Class StyleControl
 
     Private Sub SetControlEnabled()
         customFontSelect.Enabled = IsShow
+        customColorSelect.Enabled = IsShow
         CustomPointY.Enabled = IsShow
         CustomPointX.Enabled = IsShow
         SeparateText.Enabled = IsShow

@@ -14,27 +14,25 @@ Public Class ConfigWindowTests
         Settings.YearPointX = 40
         Settings.TranslatorColor = "#00FF00"
         App.LoadConfig()
-        Dim seen As ConfigWindow = Nothing
-        Dim picture As Bitmap = Nothing
         Using clock = ShowClock()
             Answer(Sub() RightClick(clock),
                    (Title, Sub(window)
-                               seen = CType(window, ConfigWindow)
-                               picture = Render(seen.previewPicture)
+                               Dim seen = CType(window, ConfigWindow)
+                               Dim picture = Render(seen.previewPicture)
+                               Assert.Equal(App.DEFAULT_FILE, seen.ImageFileName.Text)
+                               Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
+                               Assert.Equal(12, seen.TabControls.TabPages.Count)
+                               Assert.Equal("HH", seen.StyleControlHour.Format)
+                               Assert.Equal("/", seen.StyleControlSeparate1.TextValue)
+                               Assert.Equal(40, seen.StyleControlYear.PointX)
+                               Assert.False(seen.StyleControlMonth.IsShow)
+                               Assert.Equal(New Point(40, 9), seen.PreviewYear.Location)
+                               Assert.Equal(Now.ToString("HH"), seen.PreviewHour.Text)
+                               Assert.True(HasColor(picture, seen.PreviewYear.Bounds, Color.Black))
+                               Assert.False(HasColor(picture, seen.PreviewMonth.Bounds, Color.Black))
                                Click(seen.NgButton)
                            End Sub))
         End Using
-        Assert.Equal(App.DEFAULT_FILE, seen.ImageFileName.Text)
-        Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
-        Assert.Equal(12, seen.TabControls.TabPages.Count)
-        Assert.Equal("HH", seen.StyleControlHour.Format)
-        Assert.Equal("/", seen.StyleControlSeparate1.TextValue)
-        Assert.Equal(40, seen.StyleControlYear.PointX)
-        Assert.False(seen.StyleControlMonth.IsShow)
-        Assert.Equal(New Point(40, 9), seen.PreviewYear.Location)
-        Assert.Equal(Now.ToString("HH"), seen.PreviewHour.Text)
-        Assert.True(HasColor(picture, seen.PreviewYear.Bounds, Color.Black))
-        Assert.False(HasColor(picture, seen.PreviewMonth.Bounds, Color.Black))
     End Sub
 
     <Fact>
