@@ -67,9 +67,9 @@ Partial Class ConfigWindow
         Me.PreviewSeparate5 = New System.Windows.Forms.Label()
         Me.PreviewSeparate6 = New System.Windows.Forms.Label()
         Me.DragPanel = New System.Windows.Forms.Panel()
-        Me.TranslatorinigColor = New System.Windows.Forms.TextBox()
-        Me.TranslatorinigColorLabel = New System.Windows.Forms.Label()
-        Me.SelectTranslatorinigColorButton = New System.Windows.Forms.Button()
+        Me.TransparentColor = New System.Windows.Forms.TextBox()
+        Me.TransparentColorLabel = New System.Windows.Forms.Label()
+        Me.SelectTransparentColorButton = New System.Windows.Forms.Button()
         Me.VersionLabel = New System.Windows.Forms.Label()
         Me.ConfigExport = New System.Windows.Forms.LinkLabel()
         Me.ConfigImport = New System.Windows.Forms.LinkLabel()
@@ -554,38 +554,38 @@ Partial Class ConfigWindow
         Me.DragPanel.Size = New System.Drawing.Size(200, 100)
         Me.DragPanel.TabIndex = 28
         '
-        'TranslatorinigColor
+        'TransparentColor
         '
-        Me.TranslatorinigColor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TranslatorinigColor.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
-        Me.TranslatorinigColor.Location = New System.Drawing.Point(578, 417)
-        Me.TranslatorinigColor.Margin = New System.Windows.Forms.Padding(4)
-        Me.TranslatorinigColor.Name = "TranslatorinigColor"
-        Me.TranslatorinigColor.ReadOnly = True
-        Me.TranslatorinigColor.Size = New System.Drawing.Size(44, 23)
-        Me.TranslatorinigColor.TabIndex = 29
+        Me.TransparentColor.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TransparentColor.Font = New System.Drawing.Font("Yu Gothic UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
+        Me.TransparentColor.Location = New System.Drawing.Point(578, 417)
+        Me.TransparentColor.Margin = New System.Windows.Forms.Padding(4)
+        Me.TransparentColor.Name = "TransparentColor"
+        Me.TransparentColor.ReadOnly = True
+        Me.TransparentColor.Size = New System.Drawing.Size(44, 23)
+        Me.TransparentColor.TabIndex = 29
         '
-        'TranslatorinigColorLabel
+        'TransparentColorLabel
         '
-        Me.TranslatorinigColorLabel.AutoSize = True
-        Me.TranslatorinigColorLabel.Font = New System.Drawing.Font("Yu Gothic UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
-        Me.TranslatorinigColorLabel.Location = New System.Drawing.Point(512, 417)
-        Me.TranslatorinigColorLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.TranslatorinigColorLabel.Name = "TranslatorinigColorLabel"
-        Me.TranslatorinigColorLabel.Size = New System.Drawing.Size(58, 21)
-        Me.TranslatorinigColorLabel.TabIndex = 30
-        Me.TranslatorinigColorLabel.Text = "透過色" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.TransparentColorLabel.AutoSize = True
+        Me.TransparentColorLabel.Font = New System.Drawing.Font("Yu Gothic UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
+        Me.TransparentColorLabel.Location = New System.Drawing.Point(512, 417)
+        Me.TransparentColorLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.TransparentColorLabel.Name = "TransparentColorLabel"
+        Me.TransparentColorLabel.Size = New System.Drawing.Size(58, 21)
+        Me.TransparentColorLabel.TabIndex = 30
+        Me.TransparentColorLabel.Text = "透過色" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
-        'SelectTranslatorinigColorButton
+        'SelectTransparentColorButton
         '
-        Me.SelectTranslatorinigColorButton.Font = New System.Drawing.Font("Yu Gothic UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
-        Me.SelectTranslatorinigColorButton.Location = New System.Drawing.Point(630, 414)
-        Me.SelectTranslatorinigColorButton.Margin = New System.Windows.Forms.Padding(4)
-        Me.SelectTranslatorinigColorButton.Name = "SelectTranslatorinigColorButton"
-        Me.SelectTranslatorinigColorButton.Size = New System.Drawing.Size(66, 29)
-        Me.SelectTranslatorinigColorButton.TabIndex = 31
-        Me.SelectTranslatorinigColorButton.Text = "選択"
-        Me.SelectTranslatorinigColorButton.UseVisualStyleBackColor = True
+        Me.SelectTransparentColorButton.Font = New System.Drawing.Font("Yu Gothic UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point)
+        Me.SelectTransparentColorButton.Location = New System.Drawing.Point(630, 414)
+        Me.SelectTransparentColorButton.Margin = New System.Windows.Forms.Padding(4)
+        Me.SelectTransparentColorButton.Name = "SelectTransparentColorButton"
+        Me.SelectTransparentColorButton.Size = New System.Drawing.Size(66, 29)
+        Me.SelectTransparentColorButton.TabIndex = 31
+        Me.SelectTransparentColorButton.Text = "選択"
+        Me.SelectTransparentColorButton.UseVisualStyleBackColor = True
         '
         'VersionLabel
         '
@@ -632,9 +632,9 @@ Partial Class ConfigWindow
         Me.Controls.Add(Me.ConfigImport)
         Me.Controls.Add(Me.ConfigExport)
         Me.Controls.Add(Me.VersionLabel)
-        Me.Controls.Add(Me.SelectTranslatorinigColorButton)
-        Me.Controls.Add(Me.TranslatorinigColorLabel)
-        Me.Controls.Add(Me.TranslatorinigColor)
+        Me.Controls.Add(Me.SelectTransparentColorButton)
+        Me.Controls.Add(Me.TransparentColorLabel)
+        Me.Controls.Add(Me.TransparentColor)
         Me.Controls.Add(Me.DragPanel)
         Me.Controls.Add(Me.PreviewSeparate6)
         Me.Controls.Add(Me.PreviewSeparate5)
@@ -724,9 +724,9 @@ Partial Class ConfigWindow
     Friend WithEvents PreviewSeparate5 As Label
     Friend WithEvents PreviewSeparate6 As Label
     Friend WithEvents DragPanel As Panel
-    Friend WithEvents TranslatorinigColor As TextBox
-    Friend WithEvents TranslatorinigColorLabel As Label
-    Friend WithEvents SelectTranslatorinigColorButton As Button
+    Friend WithEvents TransparentColor As TextBox
+    Friend WithEvents TransparentColorLabel As Label
+    Friend WithEvents SelectTransparentColorButton As Button
     Friend WithEvents VersionLabel As Label
     Friend WithEvents ConfigExport As LinkLabel
     Friend WithEvents ConfigImport As LinkLabel

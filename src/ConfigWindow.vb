@@ -99,7 +99,7 @@ Public Class ConfigWindow
         previewPicture.ImageLocation = GetImageFile(ImageFileName.Text)
 
         '透過色
-        TranslatorinigColor.BackColor = config.StyleTransparent
+        TransparentColor.BackColor = config.StyleTransparent
 
         '各防台設定
         For Each value As String In My.Application.ControlList
@@ -151,7 +151,7 @@ Public Class ConfigWindow
 
         '画像はパスが個々にしか記録しないため、ラベル表示用PictureBoxのパスを利用する
         My.Settings.BackgroundPicture = GetImageFile(previewPicture.ImageLocation)
-        My.Settings.TranslatorColor = convertRGBtoHTML(TranslatorinigColor.BackColor)
+        My.Settings.TranslatorColor = convertRGBtoHTML(TransparentColor.BackColor)
 
         Dim styleControl As StyleControl
 
@@ -350,10 +350,10 @@ Public Class ConfigWindow
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub SelectTranslatorinigColorButton_Click(sender As Object, e As EventArgs) Handles SelectTranslatorinigColorButton.Click
+    Private Sub SelectTransparentColorButton_Click(sender As Object, e As EventArgs) Handles SelectTransparentColorButton.Click
         Dim ColorDialog As ColorDialog = New ColorDialog()
 
-        ColorDialog.Color = TranslatorinigColor.BackColor
+        ColorDialog.Color = TransparentColor.BackColor
         'Create Custom Color Option "AllowFullOpen"
         ' The user must be able to open the dialog to Create Custom Colors.
         ColorDialog.AllowFullOpen = True
@@ -362,10 +362,10 @@ Public Class ConfigWindow
         ColorDialog.SolidColorOnly = False
         'Create Custom Color Option "CustomColors"
         ' Set custom colors. 
-        ColorDialog.CustomColors = New Integer() {TranslatorinigColor.BackColor.ToArgb()}
+        ColorDialog.CustomColors = New Integer() {TransparentColor.BackColor.ToArgb()}
         If ColorDialog.ShowDialog() = DialogResult.OK Then
             ' The chosen colour lives only in the box's BackColor until SaveConfig converts it.
-            TranslatorinigColor.BackColor = ColorDialog.Color
+            TransparentColor.BackColor = ColorDialog.Color
         End If
     End Sub
 
@@ -402,12 +402,12 @@ Public Class ConfigWindow
 
         TabControls.Location = New Point(ImageFileNameLabel.Location.X, ImageFileName.Location.Y + ImageFileName.Size.Height + 12)
 
-        TranslatorinigColorLabel.Location = New Point(ImageFileNameLabel.Location.X, TabControls.Location.Y + TabControls.Size.Height + 6)
-        TranslatorinigColor.Location = New Point(TranslatorinigColorLabel.Location.X + TranslatorinigColorLabel.Size.Width + 6, TabControls.Location.Y + TabControls.Size.Height + 6)
-        SelectTranslatorinigColorButton.Location = New Point(TranslatorinigColor.Location.X + TranslatorinigColor.Size.Width + 6, TranslatorinigColor.Location.Y - 4)
+        TransparentColorLabel.Location = New Point(ImageFileNameLabel.Location.X, TabControls.Location.Y + TabControls.Size.Height + 6)
+        TransparentColor.Location = New Point(TransparentColorLabel.Location.X + TransparentColorLabel.Size.Width + 6, TabControls.Location.Y + TabControls.Size.Height + 6)
+        SelectTransparentColorButton.Location = New Point(TransparentColor.Location.X + TransparentColor.Size.Width + 6, TransparentColor.Location.Y - 4)
 
-        OkButton.Location = New Point(TabControls.Location.X + TabControls.Size.Width - OkButton.Size.Width, SelectTranslatorinigColorButton.Location.Y)
-        NgButton.Location = New Point(OkButton.Location.X - NgButton.Size.Width - 6, SelectTranslatorinigColorButton.Location.Y)
+        OkButton.Location = New Point(TabControls.Location.X + TabControls.Size.Width - OkButton.Size.Width, SelectTransparentColorButton.Location.Y)
+        NgButton.Location = New Point(OkButton.Location.X - NgButton.Size.Width - 6, SelectTransparentColorButton.Location.Y)
 
         ' When the picture is taller than the right-hand column, the buttons drop so their bottom
         ' edge lines up with the version label.
@@ -591,7 +591,7 @@ Public Class ConfigWindow
             ' Import changes only the dialog's controls, the file's StyleTransparent included;
             ' nothing is persisted until OK.
             ImageFileName.Text = xmlClass.StyleImage
-            TranslatorinigColor.BackColor = convertHTMLtoRGB(xmlClass.StyleTransparent)
+            TransparentColor.BackColor = convertHTMLtoRGB(xmlClass.StyleTransparent)
 
 
             LoadSetXmlStyle(xmlClass.StyleYear, "Year")

@@ -84,7 +84,7 @@ Public Class ConfigFileTests
                                Assert.Equal("DejaVu Serif", seen.PreviewYear.Font.Name)
                                Assert.Equal("-", seen.PreviewSeparate1.Text)
                                Assert.False(seen.PreviewMonth.Visible)
-                               Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
+                               Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), seen.TransparentColor.BackColor.ToArgb())
                                Click(seen.OkButton)
                            End Sub))
             Assert.Equal(New Size(300, 200), clock.Size)

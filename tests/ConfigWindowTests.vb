@@ -20,7 +20,7 @@ Public Class ConfigWindowTests
                                Dim seen = CType(window, ConfigWindow)
                                Dim picture = Render(seen.previewPicture)
                                Assert.Equal(App.DEFAULT_FILE, seen.ImageFileName.Text)
-                               Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), seen.TranslatorinigColor.BackColor.ToArgb())
+                               Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), seen.TransparentColor.BackColor.ToArgb())
                                Assert.Equal(12, seen.TabControls.TabPages.Count)
                                Assert.Equal("HH", seen.StyleControlHour.Format)
                                Assert.Equal("/", seen.StyleControlSeparate1.TextValue)
@@ -111,10 +111,10 @@ Public Class ConfigWindowTests
         ResetSettings()
         Dim window As New ConfigWindow()
         Answer(Sub() window.ShowDialog(),
-               (Title, Sub() Click(window.SelectTranslatorinigColorButton)),
+               (Title, Sub() Click(window.SelectTransparentColorButton)),
                ("Color", Sub(colors) PickColor(colors, Color.FromArgb(0, 0, 255))),
                (Title, Sub() Click(window.NgButton)))
-        Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), window.TranslatorinigColor.BackColor.ToArgb())
+        Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), window.TransparentColor.BackColor.ToArgb())
     End Sub
 
     <Fact>
@@ -127,7 +127,7 @@ Public Class ConfigWindowTests
                                window.StyleControlYear.setLocation(100, 110)
                                window.StyleControlSecond.IsShowCheck.Checked = False
                                window.StyleControlSeparate1.SeparateText.Text = "/"
-                               window.TranslatorinigColor.BackColor = Color.FromArgb(0, 0, 255)
+                               window.TransparentColor.BackColor = Color.FromArgb(0, 0, 255)
                                Click(window.OkButton)
                            End Sub))
             Assert.Equal(New Point(100, 110), clock.CurrentTimeYear.Location)
