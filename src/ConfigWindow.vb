@@ -441,7 +441,7 @@ Public Class ConfigWindow
                 '描画する文字
                 Dim str As String = label.Text
                 'Color
-                Dim color As SolidBrush = New SolidBrush(label.ForeColor)
+                Dim brush As SolidBrush = New SolidBrush(label.ForeColor)
 
                 '描画先とその位置
                 Dim boundsLabel As Rectangle = New Rectangle(label.Location, label.Size)
@@ -452,12 +452,12 @@ Public Class ConfigWindow
                 '文字列を描画する
                 e.Graphics.DrawString(str,
                                       label.Font,
-                                      color,
+                                      brush,
                                       boundsLabel,
                                       style)
 
                 '後始末
-                color.Dispose()
+                brush.Dispose()
             End If
         Next
         style.Dispose()

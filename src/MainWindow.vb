@@ -6,10 +6,10 @@ Public Class MainWindow
         Me.Visible = False '一度非表示
         Me.Location = New Point(My.Settings.WindowPositionX, My.Settings.WindowPositionY)
 
-        For Each TimeControlNumber In My.Application.ControlList
+        For Each TimeControlName In My.Application.ControlList
             ' This lookup must run before the reparenting below, because afterwards the labels are
             ' found only in ImageBox.Controls.
-            Dim TimeControl As Control = CType(Me.Controls("CurrentTime" & TimeControlNumber), Label)
+            Dim TimeControl As Control = CType(Me.Controls("CurrentTime" & TimeControlName), Label)
             ' The labels are moved into ImageBox and hidden; they only hold font, color, position
             ' and size, and ImageBox_Paint draws their text over the image instead.
             TimeControl.Parent = ImageBox
@@ -51,8 +51,8 @@ Public Class MainWindow
         AddHandler ImageBox.MouseMove, AddressOf Control_MouseMove
         AddHandler ImageBox.MouseUp, AddressOf Control_MouseUp
         '前景オブジェクト内に配置しているコントロールのイベント設定
-        For Each TimeControlNumber In My.Application.ControlList
-            Dim TimeControl As Control = CType(ImageBox.Controls("CurrentTime" & TimeControlNumber), Label)
+        For Each TimeControlName In My.Application.ControlList
+            Dim TimeControl As Control = CType(ImageBox.Controls("CurrentTime" & TimeControlName), Label)
             AddHandler TimeControl.DoubleClick, AddressOf Control_DoubleClick
             AddHandler TimeControl.MouseDown, AddressOf Control_MouseDown
             AddHandler TimeControl.MouseMove, AddressOf Control_MouseMove
@@ -105,9 +105,9 @@ Public Class MainWindow
 
 #Region "表示ユーティリティ"
     Private Sub ShowTime()
-        For Each TimeControlNumber In My.Application.ControlList
-            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlNumber)
-            Dim StyleConfig As StyleClass = My.Application.StyleConfig("Style" & TimeControlNumber)
+        For Each TimeControlName In My.Application.ControlList
+            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlName)
+            Dim StyleConfig As StyleClass = My.Application.StyleConfig("Style" & TimeControlName)
             ' A blank format string means the item shows its fixed separator text.
             If String.IsNullOrWhiteSpace(StyleConfig.FormatString) Then
                 TimeControl.Text = StyleConfig.SeparateText
@@ -128,9 +128,9 @@ Public Class MainWindow
         ' area and image pixels of that color see-through.
         Me.TransparencyKey = ConfigValue.StyleTransparent
         Me.Refresh()
-        For Each TimeControlNumber In My.Application.ControlList
-            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlNumber)
-            setConfigStyleItem(TimeControl, My.Application.StyleConfig("Style" & TimeControlNumber))
+        For Each TimeControlName In My.Application.ControlList
+            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlName)
+            setConfigStyleItem(TimeControl, My.Application.StyleConfig("Style" & TimeControlName))
         Next
     End Sub
 
@@ -163,9 +163,9 @@ Public Class MainWindow
 
     Private Sub ImageBox_Paint(sender As Object, e As PaintEventArgs) Handles ImageBox.Paint
         Dim stringFormat As New StringFormat()
-        For Each TimeControlNumber In My.Application.ControlList
-            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlNumber)
-            Dim StyleConfig As StyleClass = My.Application.StyleConfig("Style" & TimeControlNumber)
+        For Each TimeControlName In My.Application.ControlList
+            Dim TimeControl As Label = ImageBox.Controls("CurrentTime" & TimeControlName)
+            Dim StyleConfig As StyleClass = My.Application.StyleConfig("Style" & TimeControlName)
             If StyleConfig.IsShow Then
                 Dim Value As String
                 If String.IsNullOrWhiteSpace(StyleConfig.FormatString) Then
@@ -173,13 +173,13 @@ Public Class MainWindow
                 Else
                     Value = Now.ToString(StyleConfig.FormatString)
                 End If
-                Dim Drawing = New SolidBrush(TimeControl.ForeColor)
+                Dim brush = New SolidBrush(TimeControl.ForeColor)
                 Dim drawingRectangle = New Rectangle(TimeControl.Location, TimeControl.Size)
                 'アンチエイリアスの有効
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
-                e.Graphics.DrawString(Value, TimeControl.Font, Drawing, drawingRectangle, stringFormat)
+                e.Graphics.DrawString(Value, TimeControl.Font, brush, drawingRectangle, stringFormat)
                 '後かたづけ
-                Drawing.Dispose()
+                brush.Dispose()
             End If
         Next
         stringFormat.Dispose()

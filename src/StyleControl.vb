@@ -134,7 +134,7 @@ Public Class StyleControl
         RaiseEvent StyleChange(Me)
     End Sub
 
-    Private Sub YearPoint_ValueChanged(sender As Object, e As EventArgs) Handles CustomPointY.ValueChanged, CustomPointX.ValueChanged, SeparateText.TextChanged
+    Private Sub StyleValue_Changed(sender As Object, e As EventArgs) Handles CustomPointY.ValueChanged, CustomPointX.ValueChanged, SeparateText.TextChanged
         RaiseEvent StyleChange(Me)
     End Sub
 
@@ -149,9 +149,9 @@ Public Class StyleControl
             fontDialog.ShowEffects = False
             fontDialog.FixedPitchOnly = False
             fontDialog.AllowVectorFonts = True
-            Dim cancel = fontDialog.ShowDialog()
+            Dim result = fontDialog.ShowDialog()
             ' A cancelled dialog leaves the style unchanged and raises no event.
-            If cancel = DialogResult.Cancel Then
+            If result = DialogResult.Cancel Then
                 Return
             End If
             customFontName.Text = fontDialog.Font.Name

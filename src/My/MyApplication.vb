@@ -18,22 +18,22 @@ Partial Friend Class MyApplication
 
         StyleConfig.StyleTransparent = convertHTMLtoRGB(My.Settings.TranslatorColor)
 
-        Dim proc As String
+        Dim controlName As String
 
-        For Each proc In My.Application.ControlList
+        For Each controlName In My.Application.ControlList
 
             ' Each name needs nine settings prefixed with it, such as "YearPointX". A missing
             ' setting or an unconvertible value throws and stops startup.
-            StyleConfig("Style" & proc) = New StyleClass(
-            CBool(Settings(proc & "IsShow")),
-            Settings(proc & "Text").ToString,
-            Settings(proc & "Format").ToString,
-            Settings(proc & "FontName").ToString,
-            CSng(Settings(proc & "FontSize")),
-            getFontStyle(Settings(proc & "FontStyle").ToString),
-            convertHTMLtoRGB(Settings(proc & "Color").ToString),
-            CInt(Settings(proc & "PointX")),
-            CInt(Settings(proc & "PointY"))
+            StyleConfig("Style" & controlName) = New StyleClass(
+            CBool(Settings(controlName & "IsShow")),
+            Settings(controlName & "Text").ToString,
+            Settings(controlName & "Format").ToString,
+            Settings(controlName & "FontName").ToString,
+            CSng(Settings(controlName & "FontSize")),
+            getFontStyle(Settings(controlName & "FontStyle").ToString),
+            convertHTMLtoRGB(Settings(controlName & "Color").ToString),
+            CInt(Settings(controlName & "PointX")),
+            CInt(Settings(controlName & "PointY"))
             )
         Next
 
