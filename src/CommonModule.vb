@@ -15,7 +15,7 @@ Module CommonModule
             Dim myenum As FontStyle = field
             ' A name counts only when it exactly matches an enum name, case included; unknown
             ' names are ignored and Regular adds 0, so "Bold, Italic" gives 1 + 2 = 3.
-            If Array.IndexOf(arrayValue, myenum.ToString) + 1 > 0 Then
+            If Array.IndexOf(arrayValue, myenum.ToString) >= 0 Then
                 sum += field
             End If
         Next

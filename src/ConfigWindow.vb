@@ -1,4 +1,3 @@
-Imports VisualClock.StyleControl
 Imports System.IO
 Imports System.Xml.Serialization
 
@@ -82,7 +81,7 @@ Public Class ConfigWindow
             'スタイル管理コントールの実態を作成
             styleControl = TabControls.Controls("TabPage" & value).Controls("StyleControl" & value)
             'プレビュー表示
-            label.Text = (styleControl.Value)
+            label.Text = styleControl.Value
         Next
         ' Refresh forces previewPicture_Paint to redraw the new text.
         previewPicture.Refresh()
@@ -233,7 +232,7 @@ Public Class ConfigWindow
     Private Sub PreviewLabel_MouseMove(sender As Object, e As MouseEventArgs)
         If _isDraging Then
             ' ドラッグ中のコントロールをもらう
-            Dim base As Control = CType(sender, Label)
+            Dim base As Control = sender
             Dim locationX As Integer
             Dim locationY As Integer
             ' The label does not move during the drag, so e is relative to its fixed position. For
@@ -542,7 +541,6 @@ Public Class ConfigWindow
         targetStyle.LocationY = targetControl.PointY
         targetStyle.ValueFormat = targetControl.Format
         targetStyle.SeparateText = targetControl.TextValue
-        targetControl = Nothing
 
         Return targetStyle
     End Function

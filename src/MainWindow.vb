@@ -9,7 +9,7 @@ Public Class MainWindow
         For Each TimeControlName In My.Application.ControlList
             ' This lookup must run before the reparenting below, because afterwards the labels are
             ' found only in ImageBox.Controls.
-            Dim TimeControl As Control = CType(Me.Controls("CurrentTime" & TimeControlName), Label)
+            Dim TimeControl As Control = Me.Controls("CurrentTime" & TimeControlName)
             ' The labels are moved into ImageBox and hidden; they only hold font, color, position
             ' and size, and ImageBox_Paint draws their text over the image instead.
             TimeControl.Parent = ImageBox
@@ -52,7 +52,7 @@ Public Class MainWindow
         AddHandler ImageBox.MouseUp, AddressOf Control_MouseUp
         '前景オブジェクト内に配置しているコントロールのイベント設定
         For Each TimeControlName In My.Application.ControlList
-            Dim TimeControl As Control = CType(ImageBox.Controls("CurrentTime" & TimeControlName), Label)
+            Dim TimeControl As Control = ImageBox.Controls("CurrentTime" & TimeControlName)
             AddHandler TimeControl.DoubleClick, AddressOf Control_DoubleClick
             AddHandler TimeControl.MouseDown, AddressOf Control_MouseDown
             AddHandler TimeControl.MouseMove, AddressOf Control_MouseMove

@@ -116,8 +116,7 @@ Public Class StyleControl
         IsShowCheck.Checked = value.IsShow
 
         customFontName.Text = value.FontValue.FontFamily.Name
-        Dim style = value.FontValue.Style
-        customFontStyle.Text = getFontStyle(style.ToString()).ToString()
+        customFontStyle.Text = value.FontValue.Style.ToString()
         customFontSize.Text = value.FontValue.Size.ToString()
         customColor.BackColor = value.ColorCode
         ' NumericUpDown throws ArgumentOutOfRangeException outside Minimum to Maximum, which the
