@@ -1,13 +1,12 @@
 Imports System.IO
-Imports System.Xml.Serialization
 
 Module CommonModule
 
-    ' com valor: "Regular,Bold,Italic,Underline" retorna un FontStyle
+    ' Takes a value such as "Regular,Bold,Italic,Underline" and returns its FontStyle
     Public Function getFontStyle(ByVal value As String) As FontStyle
-        ' treiem els espais en blanc que hi pugui haver
+        ' drop any blanks it may hold
         value = Replace(value, " ", "")
-        ' dividim per comes
+        ' split it at the commas
         Dim arrayValue() As String = Split(value, ",")
 
         Dim sum As Integer = 0
@@ -32,17 +31,17 @@ Module CommonModule
         If IsNumeric("&H" & value) Then value = "#" & Right(value, 6)
         Return ColorTranslator.FromHtml(value)
     End Function
-    ' obtenim la ruta completa a una imatge que s'ha escollit com a nom d'arxiu.
-    ' si l'arxiu existeix, retornar el valor rebut.
+    ' Returns the chosen picture file, or the default picture when the name is blank
+    ' or the file does not exist.
     Public Function GetImageFile(ByVal fileName As String) As String
-        ' retornar la imatge per defecte si no hi ha dades
+        ' return the default picture when there is no value
         If String.IsNullOrWhiteSpace(fileName) Then
             fileName = My.Application.DEFAULT_FILE
-            ' si el path no existeix
+            ' if the path does not exist
         ElseIf Not File.Exists(fileName) Then
             fileName = My.Application.DEFAULT_FILE
         End If
-        ' si existeix, simplement la retornem
+        ' if it exists, return it as it is
         Return fileName
     End Function
 End Module
