@@ -366,6 +366,7 @@ Public Class ConfigWindow
             ' The chosen colour lives only in the box's BackColor until SaveConfig converts it.
             TransparentColor.BackColor = ColorDialog.Color
         End If
+        ColorDialog.Dispose()
     End Sub
 
     Private Sub TabControls_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControls.SelectedIndexChanged
